@@ -51,6 +51,18 @@ Friend Module Ui
             End Sub)
     End Sub
 
+    ''' <summary>Raises an event as the control itself does, through its protected On… method.</summary>
+    Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {args})
+    End Sub
+
+    ''' <summary>Types the text into the box and presses Enter, then waits for the page to load.</summary>
+    Sub Enter(ByVal form As Form1, ByVal text As String)
+        form.txbUrl.Text = text
+        Raise(form.txbUrl, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        PumpUntil(Function() form.lblDocStatus.Text = "ОК!")
+    End Sub
+
     ''' <summary>Pumps the message loop until the condition holds or five seconds have passed.</summary>
     Function PumpUntil(ByVal condition As Func(Of Boolean)) As Boolean
         Dim watch = Diagnostics.Stopwatch.StartNew()
