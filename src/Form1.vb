@@ -11,10 +11,10 @@ Public Class Form1
     ''' Current opacity of the launch fade, stepped up by tmrSmartLaunch.
     ''' </summary>
     Public sysSmartLaunch As Double
-    Public ReadOnly sysOpacityOnTracking As Double
-    Public ReadOnly sysOpacityOnStanding As Double
-    Public ReadOnly sysDefAppSize As Size
-    Public ReadOnly sysDefAppLocation As Size
+    Public ReadOnly sysOpacityOnTracking As Double = 0.5
+    Public ReadOnly sysOpacityOnStanding As Double = 0.9
+    Public ReadOnly sysDefAppSize As Size = New Size(1000, 550)
+    Public ReadOnly sysDefAppLocation As Size = New Size(100, 100)
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Saved here and restored in Form1_Load only when both parts are positive.
@@ -400,10 +400,6 @@ Public Class Form1
                 Me.Opacity = 1
                 Me.FullOpacityToolStripMenuItem.Checked = True
         End Select
-        If Opacity < 1 Then
-            procUncheckOpacityModes()
-            Me.HalfOpacityToolStripMenuItem.Checked = True
-        End If
         ' The clamped value is what gets stored.
         My.Settings.OpacityMode = LoadedMode
         My.Settings.Save()
@@ -830,7 +826,7 @@ Public Class Form1
         Me.opacity = sysSmartLaunch
     End Sub
 
-    Private Sub Form1_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         ' Read at start-up when AppLaunchPage is 2.
         My.Settings.URLLastVisited = wbrWebBrowser.Url
         My.Settings.Save()

@@ -11,4 +11,13 @@ Public Class BrowserTests
                         Assert.Equal("http://example.com/", form.txbUrl.Text)
                     End Sub)
     End Sub
+
+    <Fact>
+    Sub ClosingSavesTheShownAddressAsLastVisited()
+        Ui.WithForm(Sub(form)
+                        Ui.Enter(form, "example.com")
+                        form.Close()
+                        Assert.Equal(New Uri("http://example.com/"), My.Settings.URLLastVisited)
+                    End Sub)
+    End Sub
 End Class

@@ -39,14 +39,13 @@ Friend Module Ui
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
-    ''' <summary>Shows a new Form1, waits for its launch fade, runs the test and closes the form.</summary>
+    ''' <summary>Shows a new Form1, waits for its launch fade, runs the test and disposes of the form.</summary>
     Sub WithForm(ByVal test As Action(Of Form1))
         Run(Sub()
                 Using form As New Form1
                     form.Show()
                     PumpUntil(Function() Not form.tmrSmartLaunch.Enabled)
                     test(form)
-                    form.Close()
                 End Using
             End Sub)
     End Sub
