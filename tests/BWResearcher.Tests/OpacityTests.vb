@@ -26,13 +26,33 @@ Public Class OpacityTests
                     End Sub)
     End Sub
 
-    <Fact>
-    Sub SetOpacityModeTwoChecksDynamicOnly()
+    <Theory>
+    <InlineData("set OpacityMode 0", 0, 1.0)>
+    <InlineData("set OpacityMode 1", 1, 0.9)>
+    <InlineData("set OpacityMode 2", 2, 0.9)>
+    <InlineData("set OpacityMode 9", 2, 0.9)>
+    <InlineData("", 0, 1.0)>
+    <InlineData("", 1, 0.9)>
+    <InlineData("", 2, 0.9)>
+    Sub ModeCommandOrMenuSetsOpacityOneCheckAndSetting(ByVal command As String, ByVal mode As Integer, ByVal opacity As Double)
         Ui.WithForm(Sub(form)
-                        Ui.Enter(form, "set OpacityMode 2")
-                        Assert.True(form.DynamicOpacityToolStripMenuItem.Checked)
-                        Assert.False(form.HalfOpacityToolStripMenuItem.Checked)
-                        Assert.Equal(2, My.Settings.OpacityMode)
+                        Dim items = {form.FullOpacityToolStripMenuItem, form.HalfOpacityToolStripMenuItem, form.DynamicOpacityToolStripMenuItem}
+                        form.Opacity = 0.7
+                        If command = "" Then items(mode).PerformClick() Else Ui.Enter(form, command)
+                        Assert.Equal(opacity, form.Opacity)
+                        Assert.Equal(mode, My.Settings.OpacityMode)
+                        Assert.Equal(mode, Array.FindIndex(items, Function(item) item.Checked))
+                        Assert.Equal(1, items.Count(Function(item) item.Checked))
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Sub ResizingIsOpaqueInANonzeroMode()
+        Ui.WithForm(Sub(form)
+                        Ui.Raise(form, "OnResizeBegin", EventArgs.Empty)
+                        Assert.Equal(1.0, form.Opacity)
+                        Ui.Raise(form, "OnResizeEnd", EventArgs.Empty)
+                        Assert.Equal(0.9, form.Opacity)
                     End Sub)
     End Sub
 End Class
