@@ -48,6 +48,17 @@ Public Class SettingsTests
                     End Sub)
     End Sub
 
+    <Fact>
+    Sub SavedSettingsReadBackWithTheDefaultsTheyKept()
+        Ui.WithForm(Sub(form)
+                        Ui.Enter(form, "set OpacityMode 1")
+                        My.Settings.Reload()
+                        Assert.Equal(New Uri("http://www.google.com/"), My.Settings.URLStartPage)
+                        Assert.Equal(ColorTranslator.FromHtml("#AFAFFF").ToArgb, My.Settings.ThemeColor.ToArgb)
+                        Assert.Equal(1, My.Settings.OpacityMode)
+                    End Sub)
+    End Sub
+
     <Theory>
     <InlineData("0.5", 0.5)>
     <InlineData("2", 1.0)>
