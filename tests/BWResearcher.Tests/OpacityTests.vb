@@ -41,8 +41,7 @@ Public Class OpacityTests
                         If command = "" Then items(mode).PerformClick() Else Ui.Enter(form, command)
                         Assert.Equal(opacity, form.Opacity)
                         Assert.Equal(mode, My.Settings.OpacityMode)
-                        Assert.Equal(mode, Array.FindIndex(items, Function(item) item.Checked))
-                        Assert.Equal(1, items.Count(Function(item) item.Checked))
+                        Ui.OnlyChecked(items, mode)
                     End Sub)
     End Sub
 

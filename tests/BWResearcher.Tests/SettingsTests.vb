@@ -26,8 +26,7 @@ Public Class SettingsTests
                         For i = 0 To 7
                             presets(i).PerformClick()
                             themed(colours(i))
-                            Assert.Equal(i, Array.FindIndex(presets, Function(item) item.Checked))
-                            Assert.Equal(1, presets.Count(Function(item) item.Checked))
+                            Ui.OnlyChecked(presets, i)
                         Next
                         Dim box = form.UserColorToolStripTextBox
                         Ui.Raise(box, "OnGotFocus", EventArgs.Empty)
@@ -81,8 +80,7 @@ Public Class SettingsTests
                         Dim items = {form.StartPageToolStripMenuItem, form.BlankPageToolStripMenuItem, form.LastPageToolStripMenuItem}
                         Dim saved = Sub(expected As Integer)
                                         Assert.Equal(expected, My.Settings.AppLaunchPage)
-                                        Assert.Equal(expected, Array.FindIndex(items, Function(item) item.Checked))
-                                        Assert.Equal(1, items.Count(Function(item) item.Checked))
+                                        Ui.OnlyChecked(items, expected)
                                     End Sub
                         items(mode).PerformClick()
                         saved(mode)

@@ -1,6 +1,3 @@
-Imports System.Collections.Concurrent
-Imports System.Threading
-
 ''' <summary>
 ''' Runs every test on one long-lived UI thread, which owns the forms, their timers, My.Forms and
 ''' My.Settings, as the program's own thread does.
@@ -53,6 +50,12 @@ Friend Module Ui
     ''' <summary>Raises an event as the control itself does, through its protected On… method.</summary>
     Sub Raise(ByVal target As Object, ByVal method As String, ByVal args As EventArgs)
         target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {args})
+    End Sub
+
+    ''' <summary>Asserts that the item at the index is the only checked one among the items.</summary>
+    Sub OnlyChecked(ByVal items As ToolStripMenuItem(), ByVal index As Integer)
+        Assert.Equal(index, Array.FindIndex(items, Function(item) item.Checked))
+        Assert.Equal(1, items.Count(Function(item) item.Checked))
     End Sub
 
     ''' <summary>Types the text into the box and presses Enter, then waits for the page to load.</summary>
