@@ -412,7 +412,12 @@ Public Class Form1
         ' with "#", an HTML hex value such as "#AFAFFF" that replaces the name result.
         UserColor = Mid(txbUrl.Text, 16, Len(txbUrl.Text) - 15)
         My.Settings.ThemeColor = Color.FromName(UserColor)
-        If Mid(UserColor, 1, 1) = "#" Then My.Settings.ThemeColor = ColorTranslator.FromHtml(UserColor)
+        Try
+            If Mid(UserColor, 1, 1) = "#" Then My.Settings.ThemeColor = ColorTranslator.FromHtml(UserColor)
+        Catch MyExeption As System.ArgumentException
+            ' A mistyped hex value keeps the colour the bars already have.
+            My.Settings.ThemeColor = panAddressBar.BackColor
+        End Try
         panAddressBar.BackColor = My.Settings.ThemeColor
         mnuForm1Stip.BackColor = My.Settings.ThemeColor
         My.Settings.Save()
@@ -663,7 +668,12 @@ Public Class Form1
             Dim UserColor As String
             UserColor = UserColorToolStripTextBox.Text
             My.Settings.ThemeColor = Color.FromName(UserColor)
-            If Mid(UserColor, 1, 1) = "#" Then My.Settings.ThemeColor = ColorTranslator.FromHtml(UserColor)
+            Try
+                If Mid(UserColor, 1, 1) = "#" Then My.Settings.ThemeColor = ColorTranslator.FromHtml(UserColor)
+            Catch MyExeption As System.ArgumentException
+                ' A mistyped hex value keeps the colour the bars already have.
+                My.Settings.ThemeColor = panAddressBar.BackColor
+            End Try
             panAddressBar.BackColor = My.Settings.ThemeColor
             mnuForm1Stip.BackColor = My.Settings.ThemeColor
             My.Settings.Save()

@@ -44,6 +44,11 @@ Public Class SettingsTests
                             Ui.Enter(form, "set ThemeColor " + typed)
                             themed(ColorTranslator.FromHtml(typed))
                         Next
+                        Ui.Enter(form, "set ThemeColor #2030zz")
+                        themed(ColorTranslator.FromHtml("#203040"))
+                        box.Text = "#zz"
+                        Ui.Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                        themed(ColorTranslator.FromHtml("#203040"))
                     End Sub)
     End Sub
 
