@@ -167,7 +167,7 @@ Public Class Form1
 
     Private Sub GoogleSearchToolStripTextBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GoogleSearchToolStripTextBox.KeyDown
         If e.KeyCode = Keys.Enter Then
-            _wbrWebBrowser.Url = New Uri("http://www.google.com/search?q=" + GoogleSearchToolStripTextBox.Text)
+            _wbrWebBrowser.Url = New Uri("http://www.google.com/search?q=" + Uri.EscapeDataString(GoogleSearchToolStripTextBox.Text))
         End If
     End Sub
     Private Sub GoogleSearchToolStripTextBox_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GoogleSearchToolStripTextBox.GotFocus
@@ -308,22 +308,22 @@ Public Class Form1
         If Mid(txbUrl.Text, 1, 2) = "g " Then
             ' Taking Len - 2 characters from character 3 keeps everything after the two-character
             ' prefix: "g cats" gives "cats".
-            txbUrl.Text = "http://www.google.com/search?q=" + Mid(txbUrl.Text, 3, Len(txbUrl.Text) - 2)
-            _wbrWebBrowser.Url = New Uri("http://www.google.com/search?q=" + Mid(txbUrl.Text, 3, Len(txbUrl.Text) - 2))
+            txbUrl.Text = "http://www.google.com/search?q=" + Uri.EscapeDataString(Mid(txbUrl.Text, 3, Len(txbUrl.Text) - 2))
+            _wbrWebBrowser.Url = New Uri(txbUrl.Text)
         End If
         If Mid(txbUrl.Text, 1, 2) = "y " Then
-            txbUrl.Text = "http://yandex.ru/yandsearch?clid=YOUR_CLID&text=" + Mid(txbUrl.Text, 3, Len(txbUrl.Text) - 2)
-            _wbrWebBrowser.Url = New Uri("http://yandex.ru/yandsearch?clid=YOUR_CLID&text=" + Mid(txbUrl.Text, 3, Len(txbUrl.Text) - 2))
+            txbUrl.Text = "http://yandex.ru/yandsearch?clid=YOUR_CLID&text=" + Uri.EscapeDataString(Mid(txbUrl.Text, 3, Len(txbUrl.Text) - 2))
+            _wbrWebBrowser.Url = New Uri(txbUrl.Text)
         End If
         If Mid(txbUrl.Text, 1, 2) = "w " Then
-            txbUrl.Text = "http://en.wikipedia.org/wiki/Special:Search?search=" + Mid(txbUrl.Text, 3, Len(txbUrl.Text) - 2)
-            _wbrWebBrowser.Url = New Uri("http://en.wikipedia.org/wiki/Special:Search?search=" + Mid(txbUrl.Text, 3, Len(txbUrl.Text) - 2))
+            txbUrl.Text = "http://en.wikipedia.org/wiki/Special:Search?search=" + Uri.EscapeDataString(Mid(txbUrl.Text, 3, Len(txbUrl.Text) - 2))
+            _wbrWebBrowser.Url = New Uri(txbUrl.Text)
         End If
         If Mid(txbUrl.Text, 1, 3) = "rw " Then
             ' The prefix has three characters here, hence character 4 and Len - 3: "rw cats" gives
             ' "cats".
-            txbUrl.Text = "http://ru.wikipedia.org/wiki/Special:Search?search=" + Mid(txbUrl.Text, 4, Len(txbUrl.Text) - 3)
-            _wbrWebBrowser.Url = New Uri("http://ru.wikipedia.org/wiki/Special:Search?search=" + Mid(txbUrl.Text, 4, Len(txbUrl.Text) - 3))
+            txbUrl.Text = "http://ru.wikipedia.org/wiki/Special:Search?search=" + Uri.EscapeDataString(Mid(txbUrl.Text, 4, Len(txbUrl.Text) - 3))
+            _wbrWebBrowser.Url = New Uri(txbUrl.Text)
         End If
     End Sub
 
@@ -527,7 +527,7 @@ Public Class Form1
     End Sub
     'itmForm1Exit_Click File exit option processor
     Private Sub itmForm1Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles itmForm1Exit.Click
-        End
+        Me.Close()
     End Sub
 
     'BackToPreviousPageToolStripMenuItem_Click back to previous page processor
