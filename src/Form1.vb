@@ -74,7 +74,7 @@ Public Class Form1
 
     Private Sub dlgOpen_FileOk(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles dlgOpen.FileOk
         ' The chosen file path becomes a file Uri and opens in the browser.
-        _wbrWebBrowser.Url = New Uri(dlgOpen.FileName)
+        wbrWebBrowser.Url = New Uri(dlgOpen.FileName)
     End Sub
 
     Private Sub pbxOpen_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbxOpen.MouseHover
@@ -157,7 +157,7 @@ Public Class Form1
             End Try
             ' showSystemInfo has already written its page through DocumentText, and navigating now
             ' would replace it. The flag covers this one Enter press and is cleared right after.
-            If IsAppHTMLShowed = False Then _wbrWebBrowser.Url = New Uri(txbUrl.Text)
+            If IsAppHTMLShowed = False Then wbrWebBrowser.Url = New Uri(txbUrl.Text)
             IsAppHTMLShowed = False
             lblDocStatus.Visible = True
             lblDocStatus.Text = "Загрузка..."
@@ -167,7 +167,7 @@ Public Class Form1
 
     Private Sub GoogleSearchToolStripTextBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GoogleSearchToolStripTextBox.KeyDown
         If e.KeyCode = Keys.Enter Then
-            _wbrWebBrowser.Url = New Uri("http://www.google.com/search?q=" + Uri.EscapeDataString(GoogleSearchToolStripTextBox.Text))
+            wbrWebBrowser.Url = New Uri("http://www.google.com/search?q=" + Uri.EscapeDataString(GoogleSearchToolStripTextBox.Text))
         End If
     End Sub
     Private Sub GoogleSearchToolStripTextBox_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GoogleSearchToolStripTextBox.GotFocus
@@ -232,7 +232,7 @@ Public Class Form1
     Private Sub cmdProcessor()
         'Linux community link
         If txbUrl.Text = "linux" Or txbUrl.Text = "Linux" Then
-            _wbrWebBrowser.Url = New Uri("http://www.orsha.linux.by/")
+            wbrWebBrowser.Url = New Uri("http://www.orsha.linux.by/")
             txbUrl.Text = "http://www.orsha.linux.by/"
         End If
         'Web search
@@ -309,21 +309,21 @@ Public Class Form1
             ' Taking Len - 2 characters from character 3 keeps everything after the two-character
             ' prefix: "g cats" gives "cats".
             txbUrl.Text = "http://www.google.com/search?q=" + Uri.EscapeDataString(Mid(txbUrl.Text, 3, Len(txbUrl.Text) - 2))
-            _wbrWebBrowser.Url = New Uri(txbUrl.Text)
+            wbrWebBrowser.Url = New Uri(txbUrl.Text)
         End If
         If Mid(txbUrl.Text, 1, 2) = "y " Then
             txbUrl.Text = "http://yandex.ru/yandsearch?clid=YOUR_CLID&text=" + Uri.EscapeDataString(Mid(txbUrl.Text, 3, Len(txbUrl.Text) - 2))
-            _wbrWebBrowser.Url = New Uri(txbUrl.Text)
+            wbrWebBrowser.Url = New Uri(txbUrl.Text)
         End If
         If Mid(txbUrl.Text, 1, 2) = "w " Then
             txbUrl.Text = "http://en.wikipedia.org/wiki/Special:Search?search=" + Uri.EscapeDataString(Mid(txbUrl.Text, 3, Len(txbUrl.Text) - 2))
-            _wbrWebBrowser.Url = New Uri(txbUrl.Text)
+            wbrWebBrowser.Url = New Uri(txbUrl.Text)
         End If
         If Mid(txbUrl.Text, 1, 3) = "rw " Then
             ' The prefix has three characters here, hence character 4 and Len - 3: "rw cats" gives
             ' "cats".
             txbUrl.Text = "http://ru.wikipedia.org/wiki/Special:Search?search=" + Uri.EscapeDataString(Mid(txbUrl.Text, 4, Len(txbUrl.Text) - 3))
-            _wbrWebBrowser.Url = New Uri(txbUrl.Text)
+            wbrWebBrowser.Url = New Uri(txbUrl.Text)
         End If
     End Sub
 
@@ -346,7 +346,7 @@ Public Class Form1
         ' Navigation doubles as validation: if the Uri does not parse, the stored start page is
         ' kept and written back unchanged.
         Try
-            _wbrWebBrowser.Url = New Uri(URL)
+            wbrWebBrowser.Url = New Uri(URL)
         Catch MyExeption As _
                 System.UriFormatException
             URL = My.Settings.URLStartPage.ToString
