@@ -833,7 +833,7 @@ Public Class Form1
             End Select
             Exit Sub
         End If
-        Me.opacity = sysSmartLaunch
+        Me.Opacity = sysSmartLaunch
     End Sub
 
     Private Sub Form1_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
